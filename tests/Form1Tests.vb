@@ -1,5 +1,6 @@
 Public Class Form1Tests
-    Const Key As String = "HKEY_LOCAL_MACHINE\SYSTEM\ControlSet001\Control\Terminal Server\WinStations\RDP-Tcp"
+    ' CurrentControlSet: Windows maps it to the control set in use, whatever its number.
+    Const Key As String = "HKEY_LOCAL_MACHINE\SYSTEM\CurrentControlSet\Control\Terminal Server\WinStations\RDP-Tcp"
 
     Shared Sub New()
         ' Mono's file-backed registry in a fresh folder, never the machine's own store.
