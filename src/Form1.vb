@@ -1,6 +1,5 @@
 Public Class Form1
 
-    Dim readValue As String
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim port As Integer
         ' Only whole numbers from 1 to 65535 are written; any other entry is ignored without a
@@ -12,8 +11,7 @@ Public Class Form1
 
     Private Sub Form1_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
         ' Returns Nothing when the value is absent, which leaves the box empty.
-        readValue = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SYSTEM\CurrentControlSet\Control\Terminal Server\WinStations\RDP-Tcp", "PortNumber", Nothing)
-        Portbox.Text = readValue
+        Portbox.Text = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SYSTEM\CurrentControlSet\Control\Terminal Server\WinStations\RDP-Tcp", "PortNumber", Nothing)
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As System.EventArgs) Handles Button2.Click
